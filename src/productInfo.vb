@@ -1,0 +1,13 @@
+Public Class productInfo
+
+    'Close button action
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+    'Open webpage
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Website opening is left to the main window; this dialog stays open.
+        Form1.openWebPage()
+    End Sub
+End Class
