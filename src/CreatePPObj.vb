@@ -101,6 +101,12 @@ Public Class CreatePPObj
         app = Nothing
     End Sub
 
+    ' A picture of the timer window as it is shown.
+    Private Sub getFormImage(ByRef bmp As System.Drawing.Bitmap)
+        bmp = New System.Drawing.Bitmap(Form1.Width, Form1.Height)
+        Form1.DrawToBitmap(bmp, New System.Drawing.Rectangle(0, 0, Form1.Width, Form1.Height))
+    End Sub
+
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Close()
     End Sub

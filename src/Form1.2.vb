@@ -19,7 +19,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window stays fully transparent while start-up runs, so the user sees only the
         ' splash; nothing in this method makes it visible again.
         Me.Opacity = 0
@@ -52,7 +52,7 @@ Partial Public Class Form1
 
 
         'Get's the commandline arguments and looks to see if one of them ends in .lt3 so that it can automatically load it if the user chose "always open with LT3" and then has double clicked on an lt3 file
-        Dim checkM As New System.Text.RegularExpressions.Regex(".lt3$", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Dim checkM As New System.Text.RegularExpressions.Regex(".lt3$", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         ' Index 0 is the executable's own path. If several arguments match and exist, the last one
         ' wins because CLpath is overwritten each time.
         For i As Integer = 0 To Environment.GetCommandLineArgs.Length - 1

@@ -176,6 +176,13 @@ Partial Public Class Form1
     Private Sub splashTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles splashTimer.Tick
         splashTimer.Stop()
         Splash.Dispose()
+        Me.Opacity = 1
+        Me.WindowState = FormWindowState.Normal
+        ' The timer starts in Sound Activated mode, then opens the .lt3 given on the command line.
+        changeMode(1)
+        If CLpath <> "" Then
+            fileLoading(CLpath)
+        End If
         ' The trial reminder only appears once the EULA has been accepted.
         If Not My.Settings.eulaOK Then
             eulaCheck.Visible = True
@@ -430,7 +437,7 @@ Partial Public Class Form1
                     audRef = New WaveIn
                     audRef.DeviceNumber = mixerInt
                     AddHandler audRef.DataAvailable, AddressOf Me.waveObj_DataAvailable
-                    audRef.BufferMillisconds = 100
+                    audRef.BufferMilliseconds = 100
                     ' 8 kHz, 16-bit mono with 100 ms buffers gives about 1600 bytes per
                     ' DataAvailable call.
                     audRef.WaveFormat = New WaveFormat(8000, 16, 1)
@@ -564,5 +571,358 @@ Partial Public Class Form1
         ' The filled area above the trigger line shows the levels that start counting.
         Dr.FillRectangle(myCol, 0, 0, dra.Width, sliderLevel)
         VUSlider.BackgroundImage = dra
+    End Sub
+
+    Friend Sub alert(ByVal text As String, ByVal title As String)
+        MessageBox.Show(text, title)
+    End Sub
+
+    Private Sub timer()
+        If sourceOpt = 3 Then
+            showDigits(Now.Hour, Now.Minute, Now.Second)
+            Return
+        End If
+
+        ' Up counts while isCount, Down while not. A button that is not counting leaves timeStamp, so
+        ' the next count starts from the last one.
+        If (activeButId = 1 And isCount) Or (activeButId = 3 And Not isCount) Then
+            Dim gone As Double = DateAndTime.Now.Subtract(timeStamp).TotalMilliseconds
+            timeStamp = DateAndTime.Now
+            If activeButId = 1 Then
+                MStotal += gone
+            ElseIf MStotal - gone > 0 Then
+                MStotal -= gone
+            Else
+                MStotal = 0
+                allButsUp()
+                activeBut(2)
+                playSfx()
+            End If
+        End If
+        showCount()
+    End Sub
+
+    Private Sub showCount()
+        Dim hundredths As Long = Int(MStotal / 10)
+        showDigits(hundredths \ 6000, hundredths \ 100 Mod 60, hundredths Mod 100)
+    End Sub
+
+    ' Minutes or hours on the big digits 1-2, seconds or minutes on 3-4, hundredths or seconds on 5-6.
+    Private Sub showDigits(ByVal big As Long, ByVal middle As Long, ByVal small As Long)
+        digit1.Image = digs(big \ 10 Mod 10)
+        digit2.Image = digs(big Mod 10)
+        digit3.Image = digs(middle \ 10)
+        digit4.Image = digs(middle Mod 10)
+        digit5.Image = digs(small \ 10)
+        digit6.Image = digs(small Mod 10)
+    End Sub
+
+    Private Sub playSfx()
+        AxWindowsMediaPlayer1.settings.volume = My.Settings.sfxVol
+        If My.Settings.sfxCymbal Then
+            AxWindowsMediaPlayer1.URL = Path.Combine(Application.StartupPath, "cymbal.wav")
+        Else
+            AxWindowsMediaPlayer1.URL = My.Settings.sfxPath
+        End If
+    End Sub
+
+    Private Sub activeBut(ByVal id As Byte)
+        activeButId = id
+        timeStamp = DateAndTime.Now
+        Select Case id
+            Case 1
+                Cup.BackgroundImage = colImg(6)
+            Case 2
+                Cstop.BackgroundImage = colImg(If(sourceOpt = 1, 10, 8))
+            Case 3
+                Cdown.BackgroundImage = colImg(11)
+        End Select
+    End Sub
+
+    Private Sub allButsUp()
+        Cup.BackgroundImage = colImg(7)
+        Cstop.BackgroundImage = colImg(9)
+        Cdown.BackgroundImage = colImg(12)
+    End Sub
+
+    Private Sub Cup_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cup.MouseDown, Count_Up.Click
+        allButsUp()
+        activeBut(1)
+    End Sub
+
+    Private Sub Cstop_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cstop.MouseDown, Stop_Count.Click
+        allButsUp()
+        activeBut(2)
+    End Sub
+
+    Private Sub Cdown_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cdown.MouseDown, Count_Down.Click
+        allButsUp()
+        activeBut(3)
+    End Sub
+
+    Private Sub CReset_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles CReset.MouseDown, Reset_Count.Click
+        CReset.BackgroundImage = colImg(13)
+        MStotal = 0
+        timeStamp = DateAndTime.Now
+        showCount()
+    End Sub
+
+    Private Sub CReset_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles CReset.MouseUp, Reset_Count.Click
+        ClearWaitTimer.Start()
+    End Sub
+
+    Private Sub ClearWaitTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearWaitTimer.Tick
+        ClearWaitTimer.Stop()
+        CReset.BackgroundImage = colImg(14)
+    End Sub
+
+    Private Sub Options_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Options.MouseDown, Toggle_Mode.Click
+        changeMode(sourceOpt Mod 3 + 1, True)
+    End Sub
+
+    ' 1 = Sound Activated (microphone), 2 = Stopwatch, 3 = Clock.
+    Private Sub changeMode(ByVal opt As Short, Optional ByVal warn As Boolean = False)
+        If opt = sourceOpt Then Return
+        If sourceOpt = 1 Then stopWaveIn()
+        sourceOpt = opt
+        Options.BackgroundImage = colImg(Choose(opt, 4, 5, 3))
+        manualCycle.Enabled = opt <> 1
+        If opt = 1 Then
+            checkMixer()
+            initWaveIn(warn)
+        End If
+    End Sub
+
+    Private Sub stopMic()
+        changeMode(2)
+    End Sub
+
+    Private Sub MicKnob_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MicKnob.MouseDown
+        If (e.Button = Windows.Forms.MouseButtons.Left) Then
+            Micoffset = MicKnob.PointToClient(Windows.Forms.Cursor.Position)
+            Micdown = True
+        End If
+    End Sub
+
+    Private Sub MicKnob_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MicKnob.MouseUp
+        Micdown = False
+    End Sub
+
+    Private Sub MicKnob_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MicKnob.MouseMove
+        If Micdown Then
+            Dim knobAdd As Integer = TableLayoutPanel2.GetRowHeights(0) + TableLayoutPanel6.Height
+            Dim tempMicPos As Point = MicSlider.PointToClient(Windows.Forms.Cursor.Position)
+            MicKnob.Top = Math.Max(Math.Min(tempMicPos.Y - Micoffset.Y + knobAdd, (MicSlider.Height + knobAdd) - MicKnob.Height), knobAdd)
+            ' Top of the slider doubles the level, the middle keeps it, the bottom silences it.
+            remMic = Math.Max(Math.Min(tempMicPos.Y, MicSlider.Height), 0)
+            Micvol = 2 - remMic * Micfact
+        End If
+    End Sub
+
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Me.Move
+        If Me.WindowState = FormWindowState.Normal Then
+            remMeSize = Me.Bounds
+        End If
+        If Me.WindowState <> FormWindowState.Minimized Then
+            placeKnobs()
+        End If
+    End Sub
+
+    ' The knobs are children of the form: keep them over their sliders, and their places and the
+    ' slider scales in step with the slider height. remHeight is the height remVU and remMic were
+    ' taken at; the first layout takes the designer's knob places.
+    Private Sub placeKnobs()
+        If VUSlider.Height = 0 Or Not Me.Created Then Return
+        Dim knobAdd As Integer = TableLayoutPanel2.GetRowHeights(0) + TableLayoutPanel6.Height
+        If remHeight = 0 Then
+            remHeight = VUSlider.Height
+            remVU = VUKnob.Top + VUKnob.Height \ 2 - knobAdd
+            remMic = MicKnob.Top + MicKnob.Height \ 2 - knobAdd
+        End If
+        remVU = remVU * VUSlider.Height / remHeight
+        remMic = remMic * MicSlider.Height / remHeight
+        remHeight = VUSlider.Height
+        VUfact = VUSlider.Height / 32768
+        Micfact = 2 / MicSlider.Height
+        Micvol = 2 - remMic * Micfact
+        VUtrig = remVU
+        VUKnob.Location = New Point(PointToClient(VUSlider.PointToScreen(Point.Empty)).X + (VUSlider.ClientSize.Width - VUKnob.Width) \ 2, remVU - VUKnob.Height \ 2 + knobAdd)
+        MicKnob.Location = New Point(PointToClient(MicSlider.PointToScreen(Point.Empty)).X + (MicSlider.ClientSize.Width - MicKnob.Width) \ 2, remMic - MicKnob.Height \ 2 + knobAdd)
+        VUback()
+    End Sub
+
+    Private Sub fileLoading(ByVal path As String)
+        Dim f As String() = {}
+        Try
+            f = File.ReadAllText(path).Split(" "c)
+        Catch
+        End Try
+        If f.Length < 23 Then
+            alert("This file could not be opened as a Lesson Timer 3 session:" & vbNewLine & path, "Open Session Error")
+            Return
+        End If
+
+        ' Fields in the order updateChanges writes them.
+        If notes.Created Then notes.Close()
+        MStotal = f(0)
+        changeMode(f(3))
+        My.Settings.sfxCymbal = f(4)
+        My.Settings.sfxPath = HttpUtility.UrlDecode(f(5))
+        My.Settings.sfxVol = f(6)
+        Me.WindowState = FormWindowState.Normal
+        Me.Bounds = New Rectangle(f(8), f(7), f(9), f(10))
+        remMic = f(1)
+        remVU = f(2)
+        remHeight = VUSlider.Height
+        placeKnobs()
+        extraX = f(11)
+        extraY = f(12)
+        extraW = f(13)
+        extraH = f(14)
+        currentColour = Color.FromArgb(f(16), f(17), f(18))
+        form1Colour(currentColour)
+        notesRTF = Encoding.UTF8.GetString(Convert.FromBase64String(f(19)))
+        defName = HttpUtility.UrlDecode(f(20))
+        TitleLabel.Text = defName
+        If CBool(f(21)) Then Me.WindowState = FormWindowState.Minimized
+        If CBool(f(15)) Then
+            notes.Show()
+            notes.WindowState = CInt(f(22))
+        End If
+        showCount()
+        curFilePath = path
+        checkRecent()
+    End Sub
+
+    Friend Sub saveForPPObject(ByVal path As String)
+        updateChanges()
+        File.WriteAllText(path, sData)
+    End Sub
+
+    Private Sub saveSession(ByVal path As String)
+        saveForPPObject(path)
+        curFilePath = path
+        checkRecent()
+        My.Settings.Save()
+    End Sub
+
+    Private Sub Save_As_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Save_As.Click
+        SaveFileDialog1.Filter = "Lesson Timer 3 files (*.lt3)|*.lt3"
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            saveSession(SaveFileDialog1.FileName)
+        End If
+    End Sub
+
+    Private Sub Save_Session_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Save_Session.Click
+        saveSession(curFilePath)
+    End Sub
+
+    Private Sub Open_Session_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Open_Session.Click
+        OpenFileDialog1.Filter = "Lesson Timer 3 files (*.lt3)|*.lt3"
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            fileLoading(OpenFileDialog1.FileName)
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub Edit_Time_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Edit_Time.Click
+        startEdit(1)
+    End Sub
+
+    Private Sub digit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles digit1.Click, digit2.Click, digit3.Click, digit4.Click, digit5.Click, digit6.Click
+        startEdit(CInt(sender.Name.Substring(5)))
+    End Sub
+
+    ' isEditing is the digit (1-6) the caret stands over, 0 when not editing. Editing stops the count.
+    Private Sub startEdit(ByVal place As Integer)
+        If sourceOpt = 3 Then Return
+        allButsUp()
+        activeBut(2)
+        isEditing = place
+        showCaret()
+    End Sub
+
+    Private Sub showCaret()
+        Dim carets As PictureBox() = {caret1, caret2, caret3, caret4, caret5, caret6}
+        For i As Integer = 0 To 5
+            carets(i).Image = If(i + 1 = isEditing, My.Resources.caret, My.Resources.nocaret)
+        Next
+    End Sub
+
+    Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If isEditing = 0 Then Return
+        If Char.IsDigit(e.KeyChar) Then
+            ' The typed digit replaces the one under the caret in mmsshh, and the caret moves on.
+            Dim hundredths As Long = Int(MStotal / 10)
+            Dim shown As String = (hundredths \ 6000 Mod 100).ToString("00") & (hundredths \ 100 Mod 60).ToString("00") & (hundredths Mod 100).ToString("00")
+            shown = shown.Remove(isEditing - 1, 1).Insert(isEditing - 1, e.KeyChar)
+            MStotal = CInt(shown.Substring(0, 2)) * 60000 + CInt(shown.Substring(2, 2)) * 1000 + CInt(shown.Substring(4, 2)) * 10
+            isEditing = (isEditing + 1) Mod 7
+        ElseIf e.KeyChar = ChrW(Keys.Enter) Or e.KeyChar = ChrW(Keys.Escape) Then
+            isEditing = 0
+        End If
+        e.Handled = True
+        showCaret()
+        showCount()
+    End Sub
+
+    Private Sub TitleLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLabel.Click
+        defName = InputBox("Type the title to show on the timer, eg. a group code or activity name.", "Change Title", TitleLabel.Text)
+        TitleLabel.Text = defName
+    End Sub
+
+    Private Sub addDisplay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles addDisplay.Click, Show_Notes.Click
+        notes.Show()
+    End Sub
+
+    Private Sub minPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles minPanel.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub maxPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles maxPanel.Click
+        If Me.WindowState = FormWindowState.Maximized Then
+            Me.WindowState = FormWindowState.Normal
+        Else
+            Me.WindowState = FormWindowState.Maximized
+        End If
+    End Sub
+
+    Private Sub closePanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles closePanel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        CreatePPObj.ShowDialog()
+    End Sub
+
+    Private Sub Software_Key_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Software_Key.Click
+        keyDialog.ShowDialog()
+    End Sub
+
+    Private Sub Mixer_Select_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Mixer_Select.Click
+        MixerSelect.Label2.Text = "Select which computer mixer you wish to use with a" & vbNewLine & "microphone for sound operated timing"
+        MixerSelect.ShowDialog()
+        If sourceOpt = 1 Then
+            stopWaveIn()
+            initWaveIn(True)
+        End If
+    End Sub
+
+    Private Sub Sound_Effect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Sound_Effect.Click
+        sfxDialog.ShowDialog()
+    End Sub
+
+    Private Sub Other_Options_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Other_Options.Click
+        optionsDialog.ShowDialog()
+    End Sub
+
+    ' Each Help topic's text is the string resource named after its menu item.
+    Private Sub helpTopic_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Warning_.Click, The_Story.Click, How_To_Use.Click, Timing_Detentions.Click, Stopwatch_.Click, Clock_.Click, The_Buttons.Click, Change_Title.Click, Change_The_Time.Click, Lesson_Notes.Click, Saving_and_Loading.Click, A_Microphone.Click, The_Mixer.Click, Prevent_Feedback.Click
+        alert(My.Resources.ResourceManager.GetString(sender.Name), sender.Text)
+    End Sub
+
+    Private Sub Product_Information_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Product_Information.Click
+        productInfo.Label2.Text = "Lesson Timer 3" & vbCrLf & "ver " & versionN & vbCrLf & vbCrLf & If(CheckKey(), "Software Licensed for use at: " & My.Settings.orgName, alTxt)
+        productInfo.ShowDialog()
     End Sub
 End Class

@@ -123,7 +123,7 @@ Partial Public Class Form1
     Private isCount As Boolean
     Private timeStamp As Date
     Private MStotal As Double
-    Private digs As Image()
+    Private digs As Image() = {My.Resources.zero, My.Resources.one, My.Resources.two, My.Resources.three, My.Resources.four, My.Resources.five, My.Resources.six, My.Resources.seven, My.Resources.eight, My.Resources.nine}
     Private isWaveIn As Boolean
     ''' <summary>
     ''' Friend members are readable and writable from any type in this assembly, not only from this
@@ -144,16 +144,16 @@ Partial Public Class Form1
     Friend HH As Integer
     Friend dimH As Rectangle
     Private CLpath As String
-    Friend licDur As Integer
+    Friend licDur As Integer = 30
     Private remVUFact As Decimal
     Private remVUSliderHeight As Integer
     Private remVUTrig As Integer
     Friend hideMixMess As Boolean
-    Private colImg As Bitmap()
-    Friend notesRTF As String
+    Private colImg(19) As Bitmap
+    Friend notesRTF As String = ""
     Friend defName As String
     Private sData As String
-    Friend currentColour As Color
+    Friend currentColour As Color = Color.FromArgb(193, 193, 193)
     Private remMeSize As Rectangle
     Private isMinimised As Boolean
     Friend versionN As String
