@@ -850,21 +850,27 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If isEditing = 0 Then Return
-        If Char.IsDigit(e.KeyChar) Then
+        If isEditing > 0 And Char.IsDigit(e.KeyChar) Then
             ' The typed digit replaces the one under the caret in mmsshh, and the caret moves on.
             Dim hundredths As Long = Int(MStotal / 10)
             Dim shown As String = (hundredths \ 6000 Mod 100).ToString("00") & (hundredths \ 100 Mod 60).ToString("00") & (hundredths Mod 100).ToString("00")
             shown = shown.Remove(isEditing - 1, 1).Insert(isEditing - 1, e.KeyChar)
             MStotal = CInt(shown.Substring(0, 2)) * 60000 + CInt(shown.Substring(2, 2)) * 1000 + CInt(shown.Substring(4, 2)) * 10
             isEditing = (isEditing + 1) Mod 7
-        ElseIf e.KeyChar = ChrW(Keys.Enter) Or e.KeyChar = ChrW(Keys.Escape) Then
-            isEditing = 0
+            showCaret()
+            showCount()
         End If
-        e.Handled = True
-        showCaret()
-        showCount()
     End Sub
+
+    ' Enter and Escape end Edit Time, before a focused button takes them.
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If isEditing > 0 And (keyData = Keys.Enter Or keyData = Keys.Escape) Then
+            isEditing = 0
+            showCaret()
+            Return True
+        End If
+        Return MyBase.ProcessDialogKey(keyData)
+    End Function
 
     Private Sub TitleLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLabel.Click
         defName = InputBox("Type the title to show on the timer, eg. a group code or activity name.", "Change Title", TitleLabel.Text)

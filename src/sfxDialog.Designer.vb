@@ -56,7 +56,6 @@ Partial Class sfxDialog
         '
         'TrackBar1
         '
-        Me.TrackBar1.BackColor = System.Drawing.Color.Transparent
         Me.TrackBar1.Location = New System.Drawing.Point(85, 85)
         Me.TrackBar1.Maximum = 100
         Me.TrackBar1.Size = New System.Drawing.Size(325, 45)

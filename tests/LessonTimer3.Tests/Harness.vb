@@ -11,6 +11,7 @@ Friend Module Harness
     Friend ReadOnly StampPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\3jhdg3h47-ejdnkmwfc-4tjnk3nf.ini"
     Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
     Private uiThread As Thread
+    Friend SplashText As String
 
     Friend Sub Ui(ByVal body As Action)
         If uiThread Is Nothing Then
@@ -71,6 +72,7 @@ Friend Module Harness
         Dim f As Form1 = Global.Lesson_Timer_3.My.MyProject.Forms.Form1
         f.Show()
         Pump(50)
+        SplashText = Global.Lesson_Timer_3.My.MyProject.Forms.Splash.Label2.Text
         Run(f, "splashTimer_Tick", f, EventArgs.Empty)
         Pump(50)
         Return f
@@ -98,19 +100,18 @@ Friend Module Harness
         target.GetType().GetField(name, Members).SetValue(target, value)
     End Sub
 
-    ' Runs a job while answering the first modal dialog it opens: types into its text box when
-    ' asked to, then presses the button with that text, or closes it. Returns all of its text.
-    Friend Function Answer(ByVal job As Action, Optional ByVal typed As String = Nothing, Optional ByVal press As String = "OK") As String
-        Dim seen As String = Nothing
+    ' Runs a job while answering each modal dialog it opens: fill sets the dialog up, then the
+    ' button with the text press is pressed, or the dialog closed. Returns the dialogs' texts.
+    Friend Function Answer(ByVal job As Action, Optional ByVal fill As Action(Of Form) = Nothing, Optional ByVal press As String = "OK") As String
+        Dim seen As String = ""
         Dim t As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Modal)
-                               If d Is Nothing Or seen IsNot Nothing Then Return
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Modal And o.Visible)
+                               If d Is Nothing Then Return
                                Dim all As IEnumerable(Of Control) = Descendants(d)
-                               Dim box As TextBox = all.OfType(Of TextBox).FirstOrDefault()
-                               If typed IsNot Nothing And box IsNot Nothing Then box.Text = typed
                                Dim message As FieldInfo = d.GetType().GetField("msgbox_text", Members)
-                               seen = d.Text & vbLf & String.Join(vbLf, all.Select(Function(c) c.Text)) & If(message Is Nothing, "", vbLf & message.GetValue(d))
+                               seen &= d.Text & vbLf & String.Join(vbLf, all.Select(Function(c) c.Text)) & If(message Is Nothing, "", vbLf & message.GetValue(d)) & vbLf
+                               If fill IsNot Nothing Then fill(d)
                                Dim button As Button = all.OfType(Of Button).FirstOrDefault(Function(b) b.Text = press)
                                If button Is Nothing Then d.Close() Else button.PerformClick()
                            End Sub
@@ -120,7 +121,14 @@ Friend Module Harness
         Return seen
     End Function
 
-    Private Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+    Friend Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function
+
+    ' The trial stamp file as the program writes it, dated the given number of days back.
+    Friend Sub WriteStamp(ByVal daysBack As Integer)
+        Dim t As Date = Now.AddDays(-daysBack)
+        Dim fill As Func(Of Integer, String) = Function(n) New String("x"c, n)
+        File.WriteAllText(StampPath, fill(400) & t.ToString("yyyy") & fill(199) & t.ToString("MM") & fill(199) & t.ToString("dd") & fill(99) & t.ToString("HH") & fill(49) & t.ToString("mm") & fill(50))
+    End Sub
 End Module
