@@ -829,8 +829,11 @@ Partial Public Class Form1
         startEdit(1)
     End Sub
 
-    Private Sub digit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles digit1.Click, digit2.Click, digit3.Click, digit4.Click, digit5.Click, digit6.Click
-        startEdit(CInt(sender.Name.Substring(5)))
+    ' A right click is left to the menu.
+    Private Sub digit_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles digit1.MouseClick, digit2.MouseClick, digit3.MouseClick, digit4.MouseClick, digit5.MouseClick, digit6.MouseClick
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            startEdit(CInt(sender.Name.Substring(5)))
+        End If
     End Sub
 
     ' isEditing is the digit (1-6) the caret stands over, 0 when not editing. Editing stops the count.

@@ -114,7 +114,7 @@ Public Class StopwatchTests
                Assert.Equal(0, Peek(f, "isEditing"))
                Assert.Equal(83000.0, Peek(f, "MStotal"))
 
-               Run(f.digit6, "OnClick", EventArgs.Empty)
+               Run(f.digit6, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                Run(f, "OnKeyPress", New KeyPressEventArgs("7"c))
                Assert.Equal(83070.0, Peek(f, "MStotal"))
                Assert.Equal(0, Peek(f, "isEditing"))
