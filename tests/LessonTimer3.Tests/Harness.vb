@@ -62,9 +62,10 @@ Friend Module Harness
         Environment.SetEnvironmentVariable("WINMM_INPUT", Nothing)
     End Sub
 
-    ' Starts the program's main form as the program does (Load, then the splash timer's tick),
+    ' Starts the program's main form as the program does (Load, then the splash timer's tick, with
+    ' the .lt3 named on the command line if given),
     ' after stopping and closing whatever an earlier test left open.
-    Friend Function StartTimer() As Form1
+    Friend Function StartTimer(Optional ByVal commandLinePath As String = Nothing) As Form1
         For Each old As Form In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf old Is Form1 AndAlso CShort(Peek(old, "sourceOpt")) = 1 Then Run(old, "stopWaveIn")
             old.Dispose()
@@ -73,6 +74,7 @@ Friend Module Harness
         f.Show()
         Pump(50)
         SplashText = Global.Lesson_Timer_3.My.MyProject.Forms.Splash.Label2.Text
+        If commandLinePath IsNot Nothing Then Poke(f, "CLpath", commandLinePath)
         Run(f, "splashTimer_Tick", f, EventArgs.Empty)
         Pump(50)
         Return f
@@ -101,19 +103,28 @@ Friend Module Harness
     End Sub
 
     ' Runs a job while answering each modal dialog it opens: fill sets the dialog up, then the
-    ' button with the text press is pressed, or the dialog closed. Returns the dialogs' texts.
+    ' button with the text press is pressed, or the dialog closed; one still open after that is
+    ' closed. Returns the dialogs' texts.
     Friend Function Answer(ByVal job As Action, Optional ByVal fill As Action(Of Form) = Nothing, Optional ByVal press As String = "OK") As String
         Dim seen As String = ""
+        Dim answered As New HashSet(Of Form)
         Dim t As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Modal And o.Visible)
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Modal And o.Visible)
                                If d Is Nothing Then Return
+                               If Not answered.Add(d) Then
+                                   d.Close()
+                                   Return
+                               End If
                                Dim all As IEnumerable(Of Control) = Descendants(d)
                                Dim message As FieldInfo = d.GetType().GetField("msgbox_text", Members)
                                seen &= d.Text & vbLf & String.Join(vbLf, all.Select(Function(c) c.Text)) & If(message Is Nothing, "", vbLf & message.GetValue(d)) & vbLf
-                               If fill IsNot Nothing Then fill(d)
-                               Dim button As Button = all.OfType(Of Button).FirstOrDefault(Function(b) b.Text = press)
-                               If button Is Nothing Then d.Close() Else button.PerformClick()
+                               ' After the tick, so that a dialog this opens gets ticks of its own.
+                               d.BeginInvoke(New Action(Sub()
+                                                            If fill IsNot Nothing Then fill(d)
+                                                            Dim button As Button = all.OfType(Of Button).FirstOrDefault(Function(b) b.Text = press)
+                                                            If button Is Nothing Then d.Close() Else button.PerformClick()
+                                                        End Sub))
                            End Sub
         t.Start()
         job()
