@@ -8,6 +8,7 @@ Imports Lesson_Timer_3
 ' the program starts it, Form1's private members, and answers to the modal dialogs a job opens.
 Friend Module Harness
 
+    Friend ReadOnly Home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
     Friend ReadOnly StampPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\3jhdg3h47-ejdnkmwfc-4tjnk3nf.ini"
     Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
     Private uiThread As Thread

@@ -9,7 +9,7 @@ Public Class SessionTests
     Public Sub SavedSessionComesBackFromOpenRecentAndFromTheCommandLine()
         Ui(Sub()
                FreshHome()
-               Dim session As String = Path.GetTempFileName() & ".lt3"
+               Dim session As String = Path.Combine(Home, "a.lt3")
                Dim f As Form1 = StartTimer()
                f.Toggle_Mode.PerformClick()
                Poke(f, "MStotal", 205000.0)
@@ -56,7 +56,7 @@ Public Class SessionTests
     Public Sub FileWithTooFewFieldsIsRefusedAndChangesNothing()
         Ui(Sub()
                FreshHome()
-               Dim bad As String = Path.GetTempFileName() & ".lt3"
+               Dim bad As String = Path.Combine(Home, "bad.lt3")
                File.WriteAllText(bad, "12000 3 4 2")
                Dim f As Form1 = StartTimer()
                Poke(f, "MStotal", 5000.0)

@@ -28,7 +28,7 @@ Public Class SoundTests
     Public Sub RecordedLoudnessCountsUpOnlyWhileLoud()
         Ui(Sub()
                FreshHome()
-               Dim loud As String = Path.GetTempFileName()
+               Dim loud As String = Path.Combine(Home, "loud.raw")
                File.WriteAllBytes(loud, Buffer(30000).Buffer)
                Environment.SetEnvironmentVariable("WINMM_INPUT", loud)
                Dim f As Form1 = StartTimer()
