@@ -643,6 +643,7 @@ Partial Public Class Form1
         Cup.BackgroundImage = colImg(7)
         Cstop.BackgroundImage = colImg(9)
         Cdown.BackgroundImage = colImg(12)
+        CReset.BackgroundImage = colImg(14)
     End Sub
 
     Private Sub Cup_MouseDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cup.MouseDown, Count_Up.Click
