@@ -48,7 +48,6 @@ Partial Public Class Form1
         ' the rest.
         AddHandler Application.ThreadException, AddressOf UnhandledThreads
 
-        TopMost = My.Settings.keepOnTop
 
 
         'Get's the commandline arguments and looks to see if one of them ends in .lt3 so that it can automatically load it if the user chose "always open with LT3" and then has double clicked on an lt3 file

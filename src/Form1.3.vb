@@ -178,7 +178,9 @@ Partial Public Class Form1
         Splash.Dispose()
         Me.Opacity = 1
         Me.WindowState = FormWindowState.Normal
+        TopMost = My.Settings.keepOnTop
         ' The timer starts in Sound Activated mode, then opens the .lt3 given on the command line.
+        checkMixer()
         changeMode(1)
         If CLpath <> "" Then
             fileLoading(CLpath)
@@ -686,12 +688,10 @@ Partial Public Class Form1
         If opt = sourceOpt Then Return
         If sourceOpt = 1 Then stopWaveIn()
         sourceOpt = opt
+        timeStamp = DateAndTime.Now
         Options.BackgroundImage = colImg(Choose(opt, 4, 5, 3))
         manualCycle.Enabled = opt <> 1
-        If opt = 1 Then
-            checkMixer()
-            initWaveIn(warn)
-        End If
+        If opt = 1 Then initWaveIn(warn)
     End Sub
 
     Private Sub stopMic()
@@ -747,8 +747,9 @@ Partial Public Class Form1
         Micfact = 2 / MicSlider.Height
         Micvol = 2 - remMic * Micfact
         VUtrig = remVU
-        VUKnob.Location = New Point(PointToClient(VUSlider.PointToScreen(Point.Empty)).X + (VUSlider.ClientSize.Width - VUKnob.Width) \ 2, remVU - VUKnob.Height \ 2 + knobAdd)
-        MicKnob.Location = New Point(PointToClient(MicSlider.PointToScreen(Point.Empty)).X + (MicSlider.ClientSize.Width - MicKnob.Width) \ 2, remMic - MicKnob.Height \ 2 + knobAdd)
+        ' Each knob is held within its slider's span, as when it is dragged.
+        VUKnob.Location = New Point(PointToClient(VUSlider.PointToScreen(Point.Empty)).X + (VUSlider.ClientSize.Width - VUKnob.Width) \ 2, Math.Max(Math.Min(remVU - VUKnob.Height \ 2, VUSlider.Height - VUKnob.Height), 0) + knobAdd)
+        MicKnob.Location = New Point(PointToClient(MicSlider.PointToScreen(Point.Empty)).X + (MicSlider.ClientSize.Width - MicKnob.Width) \ 2, Math.Max(Math.Min(remMic - MicKnob.Height \ 2, MicSlider.Height - MicKnob.Height), 0) + knobAdd)
         VUback()
     End Sub
 
@@ -877,7 +878,10 @@ Partial Public Class Form1
     End Function
 
     Private Sub TitleLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLabel.Click
-        defName = InputBox("Type the title to show on the timer, eg. a group code or activity name.", "Change Title", TitleLabel.Text)
+        ' InputBox gives "" on Cancel, which leaves the title as it was.
+        Dim title As String = InputBox("Type the title to show on the timer, eg. a group code or activity name.", "Change Title", TitleLabel.Text)
+        If title = "" Then Return
+        defName = title
         TitleLabel.Text = defName
     End Sub
 
@@ -889,10 +893,16 @@ Partial Public Class Form1
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
+    ' isResize records a maximise and dimH the bounds before it, since Mono reports a maximised
+    ' borderless window as Normal.
     Private Sub maxPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles maxPanel.Click
-        If Me.WindowState = FormWindowState.Maximized Then
+        If isResize Then
+            isResize = False
             Me.WindowState = FormWindowState.Normal
+            Me.Bounds = dimH
         Else
+            isResize = True
+            dimH = Me.Bounds
             Me.WindowState = FormWindowState.Maximized
         End If
     End Sub

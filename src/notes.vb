@@ -10,8 +10,9 @@ Public Class notes
         End If
     End Sub
 
+    ' Only a window that is shown records its place, not one still being built.
     Private Sub notes_Move(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Move, Me.Resize
-        If Me.WindowState = FormWindowState.Normal Then
+        If Me.Visible And Me.WindowState = FormWindowState.Normal Then
             Form1.extraX = Me.Left
             Form1.extraY = Me.Top
             Form1.extraW = Me.Width

@@ -53,6 +53,19 @@ Public Class SessionTests
     End Sub
 
     <Fact>
+    Public Sub NotesOpenAgainWhereTheyWereClosed()
+        Ui(Sub()
+               FreshHome()
+               Dim f As Form1 = StartTimer()
+               f.Show_Notes.PerformClick()
+               notes().Bounds = New Rectangle(600, 500, 300, 200)
+               notes().Close()
+               f.Show_Notes.PerformClick()
+               Assert.Equal(New Rectangle(600, 500, 300, 200), notes().Bounds)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FileWithTooFewFieldsIsRefusedAndChangesNothing()
         Ui(Sub()
                FreshHome()

@@ -127,6 +127,8 @@ Public Class SoundTests
                Assert.True(f.hideMixMess)
                Assert.Equal(1S, Peek(f, "sourceOpt"))
                Assert.False(Peek(f, "isWaveIn"))
+               ' Round the modes to Sound Activated once more: no message.
+               Assert.Equal("", Answer(Sub() Enumerable.Range(1, 3).ToList().ForEach(Sub(i) f.Toggle_Mode.PerformClick())))
            End Sub)
     End Sub
 

@@ -83,6 +83,21 @@ Public Class StopwatchTests
            End Sub)
     End Sub
 
+    ' Up held through silence in Sound Activated mode: Stopwatch counts only from the change.
+    <Fact>
+    Public Sub ModeChangeStartsTheCountAfresh()
+        Ui(Sub()
+               FreshHome()
+               Dim f As Form1 = StartTimer()
+               f.Count_Up.PerformClick()
+               Pump(600)
+               Assert.Equal(0.0, Peek(f, "MStotal"))
+               f.Toggle_Mode.PerformClick()
+               Pump(200)
+               Assert.InRange(CDbl(Peek(f, "MStotal")), 1, 450)
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub ClockShowsTheTimeOfDay()
         Ui(Sub()
@@ -130,6 +145,9 @@ Public Class StopwatchTests
         Ui(Sub()
                Dim f As Form1 = Stopwatch()
                Answer(Sub() Run(f.TitleLabel, "OnClick", EventArgs.Empty), Sub(d) Descendants(d).OfType(Of TextBox).First().Text = "Year 9 Maths")
+               Assert.Equal("Year 9 Maths", f.TitleLabel.Text)
+               Assert.Equal("Year 9 Maths", f.defName)
+               Answer(Sub() Run(f.TitleLabel, "OnClick", EventArgs.Empty), Sub(d) Descendants(d).OfType(Of TextBox).First().Text = "oops", "Cancel")
                Assert.Equal("Year 9 Maths", f.TitleLabel.Text)
                Assert.Equal("Year 9 Maths", f.defName)
            End Sub)
