@@ -893,18 +893,17 @@ Partial Public Class Form1
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    ' isResize records a maximise and dimH the bounds before it, since Mono reports a maximised
-    ' borderless window as Normal.
+    ' isResize records a maximise and dimH the bounds before it. The window is fitted to the
+    ' screen's working area by hand, since Mono reports a maximised borderless window as Normal
+    ' and can't restore it.
     Private Sub maxPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles maxPanel.Click
         If isResize Then
-            isResize = False
-            Me.WindowState = FormWindowState.Normal
             Me.Bounds = dimH
         Else
-            isResize = True
             dimH = Me.Bounds
-            Me.WindowState = FormWindowState.Maximized
+            Me.Bounds = Screen.FromControl(Me).WorkingArea
         End If
+        isResize = Not isResize
     End Sub
 
     Private Sub closePanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles closePanel.Click

@@ -69,13 +69,18 @@ Public Class MenuTests
            End Sub)
     End Sub
 
-    ' Minimise and maximise need a window manager, which Xvfb alone has not: close is checked here.
+    ' Minimise needs a window manager, which Xvfb alone has not: maximise and close are checked here.
     <Fact>
-    Public Sub ClosePanelClosesTheProgram()
+    Public Sub MaxPanelTogglesAndClosePanelClosesTheProgram()
         Ui(Sub()
                FreshHome()
                Dim f As Form1 = StartTimer()
                Run(f, "stopWaveIn")
+               Dim first As Rectangle = f.Bounds
+               Run(f.maxPanel, "OnClick", EventArgs.Empty)
+               Assert.Equal(Screen.FromControl(f).WorkingArea, f.Bounds)
+               Run(f.maxPanel, "OnClick", EventArgs.Empty)
+               Assert.Equal(first, f.Bounds)
                Run(f.closePanel, "OnClick", EventArgs.Empty)
                Assert.True(f.IsDisposed)
            End Sub)

@@ -94,6 +94,12 @@ Public Class SoundTests
                Dim slider As Point = f.VUSlider.PointToScreen(Point.Empty)
                Assert.InRange(knob.Y - slider.Y, CInt(Peek(f, "remVU")) - 5, CInt(Peek(f, "remVU")) + 5)
                Assert.InRange(knob.X - slider.X, 0, f.VUSlider.Width)
+
+               ' A knob dragged past the top of its slider stays on it.
+               Drag(f.VUKnob, f.VUSlider, -0.5)
+               f.Height += 100
+               Pump(100)
+               Assert.InRange(f.VUKnob.PointToScreen(Point.Empty).Y - f.VUSlider.PointToScreen(Point.Empty).Y, -f.VUKnob.Height, f.VUSlider.Height)
            End Sub)
     End Sub
 
