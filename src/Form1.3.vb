@@ -721,7 +721,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Me.Move
-        If Me.WindowState = FormWindowState.Normal Then
+        If Me.WindowState = FormWindowState.Normal And Not isResize Then
             remMeSize = Me.Bounds
         End If
         If Me.WindowState <> FormWindowState.Minimized Then
@@ -772,6 +772,7 @@ Partial Public Class Form1
         My.Settings.sfxPath = HttpUtility.UrlDecode(f(5))
         My.Settings.sfxVol = f(6)
         Me.WindowState = FormWindowState.Normal
+        isResize = False
         Me.Bounds = New Rectangle(f(8), f(7), f(9), f(10))
         remMic = f(1)
         remVU = f(2)
@@ -897,13 +898,13 @@ Partial Public Class Form1
     ' screen's working area by hand, since Mono reports a maximised borderless window as Normal
     ' and can't restore it.
     Private Sub maxPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles maxPanel.Click
+        isResize = Not isResize
         If isResize Then
-            Me.Bounds = dimH
-        Else
             dimH = Me.Bounds
             Me.Bounds = Screen.FromControl(Me).WorkingArea
+        Else
+            Me.Bounds = dimH
         End If
-        isResize = Not isResize
     End Sub
 
     Private Sub closePanel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles closePanel.Click

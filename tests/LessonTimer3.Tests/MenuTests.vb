@@ -79,6 +79,7 @@ Public Class MenuTests
                Dim first As Rectangle = f.Bounds
                Run(f.maxPanel, "OnClick", EventArgs.Empty)
                Assert.Equal(Screen.FromControl(f).WorkingArea, f.Bounds)
+               Assert.Equal(first, Peek(f, "remMeSize"))
                Run(f.maxPanel, "OnClick", EventArgs.Empty)
                Assert.Equal(first, f.Bounds)
                Run(f.closePanel, "OnClick", EventArgs.Empty)
