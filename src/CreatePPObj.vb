@@ -42,6 +42,8 @@ Public Class CreatePPObj
         Dim fs As New IO.FileStream(iconOut, IO.FileMode.OpenOrCreate)
         ic.Save(fs)
         fs.Close()
+        ic.Dispose()
+        bmp.Dispose()
         createPPObject(fileName, bmpOut, iconOut)
         ' If an exception occurs earlier, these temporary files are not deleted.
         IO.File.Delete(bmpOut)

@@ -33,8 +33,8 @@ Partial Public Class Form1
 
         'add Panel1 to the form, dock it and send to the back behind all other controls
         With Panel1
-            ' Docking is laid out in reverse z-order, so sending the fill panel to the back lets
-            ' it take only the space left after the other docked controls.
+            ' Docking is laid out in reverse z-order, so the panel at the back is docked first and
+            ' fills the whole client area, behind the timer's own fill panel.
             .Parent = Me
             .Dock = DockStyle.Fill
             .SendToBack()

@@ -286,6 +286,7 @@ Partial Public Class Form1
                 End If
             Next
         Next
+        maskbm.Dispose()
         Return outImage
     End Function
 
@@ -297,7 +298,12 @@ Partial Public Class Form1
         Dim cImg1 As Bitmap() = New Bitmap() {My.Resources.mainback2, My.Resources.levelSlider, My.Resources.onOffSlider, My.Resources.OpClk, My.Resources.OpMic, My.Resources.OpSwa, My.Resources.UpOn, My.Resources.UpUp, My.Resources.StOn, My.Resources.StUp, My.Resources.WIStOn, My.Resources.DnOn, My.Resources.DnUp, My.Resources.ZeOn, My.Resources.ZeUp, My.Resources.tick, My.Resources.arrow4, My.Resources.MinimiseImage, My.Resources.CloseImage, My.Resources.MaxImage}
         Dim cImg2 As Bitmap() = New Bitmap() {My.Resources.mainMask, My.Resources.levelSlider, My.Resources.onOffSlider, My.Resources.OpClkMsk, My.Resources.OpMicMsk, My.Resources.OpSwaMsk, My.Resources.UpOnMsk, My.Resources.UpUpMsk, My.Resources.StOnMsk, My.Resources.StUpMsk, My.Resources.WIStOnMsk, My.Resources.DnOnMsk, My.Resources.DnUpMsk, My.Resources.ZeOnMsk, My.Resources.ZeUpMsk, My.Resources.tickMsk, My.Resources.arrow4, My.Resources.MinimiseImageMask, My.Resources.CloseImageMask, My.Resources.MaxImageMask}
         For com As Integer = 0 To 19
+            ' The previous recolour is released here; every control showing it is given the
+            ' new one below before the form paints again.
+            If Not colImg(com) Is Nothing Then colImg(com).Dispose()
             colImg(com) = changeCol(cImg1(com), cImg2(com), coll)
+            cImg1(com).Dispose()
+            cImg2(com).Dispose()
         Next
         TableLayoutPanel2.BackgroundImage = colImg(0)
         TableLayoutPanel6.BackColor = coll
@@ -572,7 +578,10 @@ Partial Public Class Form1
         sliderLevel = VUtrig
         ' The filled area above the trigger line shows the levels that start counting.
         Dr.FillRectangle(myCol, 0, 0, dra.Width, sliderLevel)
+        Dr.Dispose()
+        Dim oldBack As Image = VUSlider.BackgroundImage
         VUSlider.BackgroundImage = dra
+        If Not oldBack Is Nothing Then oldBack.Dispose()
     End Sub
 
     Friend Sub alert(ByVal text As String, ByVal title As String)
