@@ -49,6 +49,7 @@ Public Class CreatePPObj
         IO.File.Delete(bmpOut)
         IO.File.Delete(iconOut)
         IO.File.Delete(fileName)
+        shortcutBmp.Dispose()
         shortcutBmp = Nothing
     End Sub
 
