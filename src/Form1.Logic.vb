@@ -223,7 +223,7 @@ Partial Public Class Form1
             ' Mouse capture must be released before the message is passed on, or the panel keeps
             ' the mouse and the window does not move.
             DragPanel.Capture = False
-            Dim msg As [Message] = [Message].Create(Me.Handle, 161, New IntPtr(2), IntPtr.Zero)
+            Dim msg As [Message] = [Message].Create(Me.Handle, 161, New IntPtr(HTCAPTION), IntPtr.Zero)
             Me.DefWndProc(msg)
         End If
     End Sub
@@ -240,7 +240,7 @@ Partial Public Class Form1
             ElseIf vPoint.X > Me.Width - 5 AndAlso vPoint.Y < 5 Then
                 m.Result = New IntPtr(HTTOPRIGHT)
             ElseIf vPoint.X < 5 AndAlso vPoint.Y > Me.Height - 5 Then
-                m.Result = New IntPtr(16)
+                m.Result = New IntPtr(HTBOTTOMLEFT)
             ElseIf vPoint.X > Me.Width - 5 AndAlso vPoint.Y > Me.Height - 5 Then
                 m.Result = New IntPtr(HTBOTTOMRIGHT)
             ElseIf vPoint.Y > Me.Height - 5 Then
