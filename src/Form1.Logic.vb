@@ -257,10 +257,10 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Function changeCol(ByRef origg As Bitmap, ByRef maskk As Bitmap, ByRef collImg As System.Drawing.Color)
+    Private Function changeCol(ByRef original As Bitmap, ByRef mask As Bitmap, ByRef colour As System.Drawing.Color)
         ' Work is done on copies, so the shared resource bitmaps stay unchanged between recolours.
-        Dim outImage As Bitmap = New Bitmap(CType(origg, Image))
-        Dim maskbm As Bitmap = New Bitmap(CType(maskk, Image))
+        Dim outImage As Bitmap = New Bitmap(original)
+        Dim maskbm As Bitmap = New Bitmap(mask)
         Dim rows, cols As Integer
         cols = outImage.Width
         rows = outImage.Height
@@ -279,9 +279,9 @@ Partial Public Class Form1
                     g0 = masterC.G - 193
                     b0 = masterC.B - 193
                     Dim r2, g2, b2 As Integer
-                    r2 = Math.Max(Math.Min(r0 + collImg.R, 255), 0)
-                    g2 = Math.Max(Math.Min(g0 + collImg.G, 255), 0)
-                    b2 = Math.Max(Math.Min(b0 + collImg.B, 255), 0)
+                    r2 = Math.Max(Math.Min(r0 + colour.R, 255), 0)
+                    g2 = Math.Max(Math.Min(g0 + colour.G, 255), 0)
+                    b2 = Math.Max(Math.Min(b0 + colour.B, 255), 0)
                     outImage.SetPixel(c, r, Color.FromArgb(r2, g2, b2))
                 End If
             Next
@@ -290,7 +290,7 @@ Partial Public Class Form1
         Return outImage
     End Function
 
-    Friend Sub form1Colour(ByVal coll As Color)
+    Friend Sub form1Colour(ByVal colour As Color)
         ' GetPixel and SetPixel run per pixel on 20 images, hence the wait cursor.
         Cursor = Cursors.WaitCursor
         ' Both arrays must stay 20 long and index-aligned; colImg indices below depend on this
@@ -301,13 +301,13 @@ Partial Public Class Form1
             ' The previous recolour is released here; every control showing it is given the
             ' new one below before the form paints again.
             If Not colImg(com) Is Nothing Then colImg(com).Dispose()
-            colImg(com) = changeCol(cImg1(com), cImg2(com), coll)
+            colImg(com) = changeCol(cImg1(com), cImg2(com), colour)
             cImg1(com).Dispose()
             cImg2(com).Dispose()
         Next
         TableLayoutPanel2.BackgroundImage = colImg(0)
-        TableLayoutPanel6.BackColor = coll
-        Me.BackColor = coll
+        TableLayoutPanel6.BackColor = colour
+        Me.BackColor = colour
         MicKnob.BackgroundImage = colImg(1)
         VUKnob.BackgroundImage = colImg(2)
         addDisplay.BackgroundImage = colImg(16)
@@ -326,8 +326,8 @@ Partial Public Class Form1
         Cup.BackgroundImage = colImg(7)
         Cstop.BackgroundImage = colImg(10)
         Cdown.BackgroundImage = colImg(12)
-        VUSlider.BackColor = coll
-        MicSlider.BackColor = Color.FromArgb(Math.Max(coll.R - 50, 0), Math.Max(coll.G - 50, 0), Math.Max(coll.B - 50, 0))
+        VUSlider.BackColor = colour
+        MicSlider.BackColor = Color.FromArgb(Math.Max(colour.R - 50, 0), Math.Max(colour.G - 50, 0), Math.Max(colour.B - 50, 0))
         Cursor = Cursors.Default
 
     End Sub
