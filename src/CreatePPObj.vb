@@ -69,9 +69,8 @@ Public Class CreatePPObj
             app = New PowerPoint.Application
         End If
         With app.Presentations.Add(Microsoft.Office.Core.MsoTriState.msoFalse)
-            Dim layout As PowerPoint.PpSlideLayout = PowerPoint.PpSlideLayout.ppLayoutBlank
             Dim index As Integer
-            With .Slides.Add(1, layout)
+            With .Slides.Add(1, PowerPoint.PpSlideLayout.ppLayoutBlank)
                 ' Embeds the file shown as the blank icon, so only the picture fill set below is
                 ' visible.
                 .Shapes.AddOLEObject(0, 0, -1, -1, , fileName, Microsoft.Office.Core.MsoTriState.msoTrue, iconPath)

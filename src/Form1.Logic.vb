@@ -354,9 +354,7 @@ Partial Public Class Form1
     Private Sub MainMenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MainMenu.Opening
         MainMenu.Items("Save_Session").Enabled = File.Exists(curFilePath)
 
-        Dim drownDownItem As ToolStripMenuItem
-        drownDownItem = OpenRecentToolStripMenuItem
-        drownDownItem.DropDownItems.Clear()
+        OpenRecentToolStripMenuItem.DropDownItems.Clear()
         Dim i As Integer = 0
         ' Index advances only when the entry is kept, since RemoveAt shifts the later entries
         ' down.
@@ -370,12 +368,11 @@ Partial Public Class Form1
         Dim str As String
         For Each str In My.Settings.recent
             ' Item text is the path; openRecent reads it back through sender.ToString.
-            drownDownItem.DropDownItems.Add(str, Nothing, AddressOf Me.openRecent)
+            OpenRecentToolStripMenuItem.DropDownItems.Add(str, Nothing, AddressOf Me.openRecent)
         Next
         ' The separator is re-added after Clear so that it sits below the recent entries.
-        drownDownItem.DropDownItems.Add(ToolStripSeparator1)
-        drownDownItem.DropDownItems.Add("Clear List", Nothing, AddressOf Me.clearRecent)
-        drownDownItem = Nothing
+        OpenRecentToolStripMenuItem.DropDownItems.Add(ToolStripSeparator1)
+        OpenRecentToolStripMenuItem.DropDownItems.Add("Clear List", Nothing, AddressOf Me.clearRecent)
     End Sub
 
     Private Sub checkRecent()
@@ -407,7 +404,7 @@ Partial Public Class Form1
 
     Private Sub updateChanges()
         Dim minned As Boolean = False
-        Dim maxxed As Byte = 0
+        Dim notesState As Byte = 0
 
         If Me.WindowState = FormWindowState.Minimized Then
             minned = True
@@ -415,12 +412,12 @@ Partial Public Class Form1
 
         If notes.Created = True Then
             notesRTF = notes.RTB1.Rtf
-            maxxed = notes.WindowState
+            notesState = notes.WindowState
         End If
 
         ' Fields are positional and space-separated, so free text is URL-encoded or Base64-encoded
         ' to keep spaces out. Reordering breaks every saved session.
-        sData = MStotal.ToString & " " & remMic & " " & remVU & " " & sourceOpt & " " & My.Settings.sfxCymbal & " " & HttpUtility.UrlEncode(My.Settings.sfxPath) & " " & My.Settings.sfxVol & " " & remMeSize.Top & " " & remMeSize.Left & " " & remMeSize.Width & " " & remMeSize.Height & " " & extraX & " " & extraY & " " & extraW & " " & extraH & " " & notes.Created & " " & currentColour.R & " " & currentColour.G & " " & currentColour.B & " " & Convert.ToBase64String(Encoding.UTF8.GetBytes(notesRTF)) & " " & HttpUtility.UrlEncode(defName) & " " & CStr(minned) & " " & CStr(maxxed)
+        sData = MStotal.ToString & " " & remMic & " " & remVU & " " & sourceOpt & " " & My.Settings.sfxCymbal & " " & HttpUtility.UrlEncode(My.Settings.sfxPath) & " " & My.Settings.sfxVol & " " & remMeSize.Top & " " & remMeSize.Left & " " & remMeSize.Width & " " & remMeSize.Height & " " & extraX & " " & extraY & " " & extraW & " " & extraH & " " & notes.Created & " " & currentColour.R & " " & currentColour.G & " " & currentColour.B & " " & Convert.ToBase64String(Encoding.UTF8.GetBytes(notesRTF)) & " " & HttpUtility.UrlEncode(defName) & " " & CStr(minned) & " " & CStr(notesState)
     End Sub
 
     Private Sub initWaveIn(Optional ByVal warn As Boolean = False)
@@ -487,7 +484,7 @@ Partial Public Class Form1
 
     Private Sub waveObj_DataAvailable(ByVal sender As Object, ByVal e As NAudio.Wave.WaveInEventArgs)
         Dim maxValue As Integer = 0
-        Dim value, absValue As Integer
+        Dim value As Integer
 
         ' Samples are 16-bit little-endian, so the loop steps by 2 and stops two bytes short of
         ' the end to stay in range. A trailing odd byte is ignored.
@@ -495,8 +492,7 @@ Partial Public Class Form1
             value = BitConverter.ToInt16(e.Buffer, index)
             ' value is an Integer, so -32768 becomes 32768 without overflow. The peak therefore
             ' ranges from 0 to 32768, which matches the 32768 in showVU.
-            absValue = Math.Abs(value)
-            maxValue = Math.Max(absValue, maxValue)
+            maxValue = Math.Max(Math.Abs(value), maxValue)
         Next
         showVU(maxValue)
     End Sub
@@ -555,8 +551,7 @@ Partial Public Class Form1
         If VUdown Then
             Dim knobAdd As Integer = TableLayoutPanel2.GetRowHeights(0) + TableLayoutPanel6.Height
 
-            Dim tempVUPos As New Point
-            tempVUPos = VUSlider.PointToClient(Windows.Forms.Cursor.Position)
+            Dim tempVUPos As Point = VUSlider.PointToClient(Windows.Forms.Cursor.Position)
             remVU = tempVUPos.Y
             Dim tempPos As Integer = tempVUPos.Y - VUoffset.Y + knobAdd
             ' The knob is held within the slider's span, offset by the header height knobAdd.
@@ -570,17 +565,14 @@ Partial Public Class Form1
 
     Private Sub VUback()
         'Updates the background of the VU slider to indicate the responsiveness
-        Dim dra As New Bitmap(VUSlider.Width, VUSlider.Height)
-        Dim Dr As Graphics = Graphics.FromImage(dra)
-        Dim myCol As Brush = Brushes.Tomato
-        Dim sliderLevel As Integer
+        Dim sliderBack As New Bitmap(VUSlider.Width, VUSlider.Height)
+        Dim g As Graphics = Graphics.FromImage(sliderBack)
 
-        sliderLevel = VUtrig
         ' The filled area above the trigger line shows the levels that start counting.
-        Dr.FillRectangle(myCol, 0, 0, dra.Width, sliderLevel)
-        Dr.Dispose()
+        g.FillRectangle(Brushes.Tomato, 0, 0, sliderBack.Width, VUtrig)
+        g.Dispose()
         Dim oldBack As Image = VUSlider.BackgroundImage
-        VUSlider.BackgroundImage = dra
+        VUSlider.BackgroundImage = sliderBack
         If Not oldBack Is Nothing Then oldBack.Dispose()
     End Sub
 
